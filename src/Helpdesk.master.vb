@@ -18,6 +18,7 @@ Partial Class HelpDesk
 
     Private proxyClient As New ClientClient
     Private proxyAppGlobal As New AppGlobalClient
+    Private isNaverChangeLoginName As Boolean = CBool(ConfigurationManager.AppSettings("isNaverChangeLoginName"))
 
     ''' <summary>
     ''' A default profile object is returned corresponding to the current HttpContext.

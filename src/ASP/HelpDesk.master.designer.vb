@@ -22,6 +22,12 @@ Public Class helpdesk_master
         ContentPlaceHolders.Add("cph_helpdesk")
     End Sub
 
+    Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
     <System.Web.UI.TemplateContainerAttribute(GetType(System.Web.UI.MasterPage)), _
      System.Web.UI.TemplateInstanceAttribute(System.Web.UI.TemplateInstance.Single)> _
     Public Overridable Property Template_CPH_HelpDesk() As System.Web.UI.ITemplate
