@@ -213,6 +213,7 @@ Partial Class HelpDesk
                 AccessLogsDs = Nothing
             End If
             uxModuleName.Text = proxyAppGlobal.GetModuleName(Pelravia.Bank.SessionHelper.User.UserId)
+            proxyAppGlobal.Close()
         Catch tex As ThreadAbortException
             'Do nothing
 
@@ -220,6 +221,9 @@ Partial Class HelpDesk
             MessageBox.Show(ex.Message)
         Finally
             ds = Nothing
+            ' A failed call skips the Close above; Abort releases that client and leaves a closed one as it is.
+            proxyClient.Abort()
+            proxyAppGlobal.Abort()
         End Try
 
         ' These run even when the block above failed, so the hidden fields always reflect the
