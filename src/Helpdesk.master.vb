@@ -98,12 +98,6 @@ Partial Class HelpDesk
             ' Responses are cached on the server only and kept out of the browser history.
             Response.Cache.SetCacheability(HttpCacheability.Server)
             Response.Cache.SetAllowResponseInBrowserHistory(False)
-            If Not Me.Page.IsPostBack Then
-
-                Dim strAppName As String
-                If (isNaverChangeLoginName = True) Then strAppName = Request.ApplicationPath
-            End If
-
             If Not isNaverChangeLoginName Then
                 uxChangeLoginNamelnk.Visible = False
                 uxlnkHtmlLit.Visible = False
