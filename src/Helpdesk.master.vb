@@ -49,7 +49,7 @@ Partial Class HelpDesk
 
         ' When the setting is missing, the label keeps its markup text.
         If ConfigurationManager.AppSettings("CompanyName") IsNot Nothing Then
-            uxCompanyName.Text = ConfigurationManager.AppSettings("CompanyName").ToString()
+            uxCompanyName.Text = ConfigurationManager.AppSettings("CompanyName")
         End If
 
         If Session("HelpDesk_CustomerId") Is Nothing Then
@@ -154,7 +154,7 @@ Partial Class HelpDesk
                 End Try
 
                 If Not String.IsNullOrEmpty(Request("reason")) Then
-                    uxSecureInfo.Text = uxSecureInfo.Text + "<br/>" + Request("reason").ToString()
+                    uxSecureInfo.Text = uxSecureInfo.Text + "<br/>" + Request("reason")
                     uxSecureInfo.Text = ""
                 End If
             End If
